@@ -1,0 +1,76 @@
+Imports MySql.Data.MySqlClient
+Public Class ItemsForm
+
+    ''' <summary>
+    ''' Captured once when the form is created, so the date picker resets to that moment rather than
+    ''' to the time of each save.
+    ''' </summary>
+    Private saveNow As DateTime = DateTime.Now
+
+
+    'inserting items into the database
+    Private Sub insertItem()
+
+        Using conn As New MySql.Data.MySqlClient.MySqlConnection(connString)
+            Using cmd As New MySql.Data.MySqlClient.MySqlCommand
+
+                With cmd
+
+                    .Connection = conn
+                    .CommandText = "insert into items (item_name, item_volume, is_fragile, item_type, item_description, manufacturer, manufacture_date) values (@in,@iv,@isf,@it,@ides,@mf,@mfd)"
+                    .CommandType = CommandType.Text
+                    .Parameters.AddWithValue("@in", itemNameBox.Text)
+                    ' volumeBox allows at most 3 digits, so a number always fits Int16; empty or
+                    ' non-numeric text throws FormatException, which the MySqlException handler
+                    ' does not catch.
+                    .Parameters.AddWithValue("@iv", Convert.ToInt16(volumeBox.Text))
+                    ' Neither button checked stores 0.
+                    .Parameters.AddWithValue("@isf", If(fragileYes.Checked = True, 1, 0))
+                    .Parameters.AddWithValue("@ides", descriptionTextBox.Text)
+                    .Parameters.AddWithValue("@it", typeBox.Text)
+                    .Parameters.AddWithValue("@mf", manufacturerBox.Text)
+                    ' Only the date is sent, as yyyy-MM-dd text; the time of day is dropped.
+                    .Parameters.AddWithValue("@mfd", String.Format("{0:yyyy-MM-dd}", manufactureDatePicker.Value))
+
+                End With
+                Try
+                    conn.Open()
+                    cmd.ExecuteNonQuery()
+                    conn.Close()
+                Catch ex As MySqlException
+                    MessageBox.Show(ex.Message)
+                Finally
+                    conn.Dispose()
+                End Try
+            End Using
+        End Using
+
+    End Sub
+
+    'save added item, clear the textboxes and reset the date picker
+    Private Sub saveItem_Click(sender As Object, e As EventArgs) Handles saveItem.Click
+        ' Fields are cleared even after a database error, because insertItem only shows the
+        ' message and returns.
+        insertItem()
+        itemNameBox.Clear()
+        typeBox.Clear()
+        manufacturerBox.Clear()
+        volumeBox.Clear()
+        descriptionTextBox.Clear()
+        manufactureDatePicker.Value = saveNow
+    End Sub
+
+    'back to the Main form
+    Private Sub backToMenu_Click(sender As Object, e As EventArgs) Handles backToMenu.Click
+        Me.Hide()
+        My.Forms.MainForm.Show()
+    End Sub
+
+    'show the inventory form
+    Private Sub toItemsShow_Click(sender As Object, e As EventArgs) Handles toItemsShow.Click
+        calledFromItemsForm = True
+        Me.Hide()
+        My.Forms.InventoryForm.Show()
+
+    End Sub
+End Class
