@@ -8,36 +8,37 @@ Public Class ItemsForm
     Private saveNow As DateTime = DateTime.Now
 
 
-    'inserting items into the database
-    Private Sub insertItem()
+    'inserting items into the database; True once the item is saved
+    Private Function insertItem() As Boolean
 
         Using conn As New MySql.Data.MySqlClient.MySqlConnection(connString)
             Using cmd As New MySql.Data.MySqlClient.MySqlCommand
-
-                With cmd
-
-                    .Connection = conn
-                    .CommandText = "insert into items (item_name, item_volume, is_fragile, item_type, item_description, manufacturer, manufacture_date) values (@in,@iv,@isf,@it,@ides,@mf,@mfd)"
-                    .CommandType = CommandType.Text
-                    .Parameters.AddWithValue("@in", itemNameBox.Text)
-                    ' volumeBox allows at most 3 digits, so a number always fits Int16; empty or
-                    ' non-numeric text throws FormatException, which the MySqlException handler
-                    ' does not catch.
-                    .Parameters.AddWithValue("@iv", Convert.ToInt16(volumeBox.Text))
-                    ' Neither button checked stores 0.
-                    .Parameters.AddWithValue("@isf", If(fragileYes.Checked = True, 1, 0))
-                    .Parameters.AddWithValue("@ides", descriptionTextBox.Text)
-                    .Parameters.AddWithValue("@it", typeBox.Text)
-                    .Parameters.AddWithValue("@mf", manufacturerBox.Text)
-                    ' Only the date is sent, as yyyy-MM-dd text; the time of day is dropped.
-                    .Parameters.AddWithValue("@mfd", String.Format("{0:yyyy-MM-dd}", manufactureDatePicker.Value))
-
-                End With
                 Try
+                    With cmd
+
+                        .Connection = conn
+                        .CommandText = "insert into items (item_name, item_volume, is_fragile, item_type, item_description, manufacturer, manufacture_date) values (@in,@iv,@isf,@it,@ides,@mf,@mfd)"
+                        .CommandType = CommandType.Text
+                        .Parameters.AddWithValue("@in", itemNameBox.Text)
+                        ' volumeBox allows at most 3 digits, so a number always fits Int16; empty or
+                        ' non-numeric text throws FormatException, whose message is shown below.
+                        .Parameters.AddWithValue("@iv", Convert.ToInt16(volumeBox.Text))
+                        ' Neither button checked stores 0.
+                        .Parameters.AddWithValue("@isf", If(fragileYes.Checked = True, 1, 0))
+                        .Parameters.AddWithValue("@ides", descriptionTextBox.Text)
+                        .Parameters.AddWithValue("@it", typeBox.Text)
+                        .Parameters.AddWithValue("@mf", manufacturerBox.Text)
+                        ' Only the date is sent, as yyyy-MM-dd text; the time of day is dropped.
+                        .Parameters.AddWithValue("@mfd", String.Format("{0:yyyy-MM-dd}", manufactureDatePicker.Value))
+
+                    End With
                     conn.Open()
                     cmd.ExecuteNonQuery()
                     conn.Close()
+                    insertItem = True
                 Catch ex As MySqlException
+                    MessageBox.Show(ex.Message)
+                Catch ex As FormatException
                     MessageBox.Show(ex.Message)
                 Finally
                     conn.Dispose()
@@ -45,13 +46,12 @@ Public Class ItemsForm
             End Using
         End Using
 
-    End Sub
+    End Function
 
     'save added item, clear the textboxes and reset the date picker
     Private Sub saveItem_Click(sender As Object, e As EventArgs) Handles saveItem.Click
-        ' Fields are cleared even after a database error, because insertItem only shows the
-        ' message and returns.
-        insertItem()
+        ' After an error the fields keep what was typed.
+        If Not insertItem() Then Return
         itemNameBox.Clear()
         typeBox.Clear()
         manufacturerBox.Clear()

@@ -28,13 +28,18 @@ Module Helpers
         Next
         connString = TestConnString
         Dim failure As Exception = Nothing
+        ' An exception that a form's event throws inside Windows Forms arrives here, as it does
+        ' in the running program.
+        Dim unhandled As Threading.ThreadExceptionEventHandler = Sub(sender, e) failure = e.Exception
         Dim thread As New Threading.Thread(
             Sub()
+                AddHandler Windows.Forms.Application.ThreadException, unhandled
                 Try
                     steps()
                 Catch ex As Exception
                     failure = ex
                 Finally
+                    RemoveHandler Windows.Forms.Application.ThreadException, unhandled
                     For Each form In Application.OpenForms.Cast(Of Form).ToList()
                         form.Dispose()
                     Next
@@ -63,6 +68,26 @@ Module Helpers
             adapter.Fill(table)
         End Using
         Return table
+    End Function
+
+    ''' <summary>
+    ''' Runs the step on the forms' thread, closing each message box that it shows as a user
+    ''' would; returns how many there were.
+    ''' </summary>
+    Function MessagesShown(stepAction As Action) As Integer
+        Dim count = 0
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                        count += 1
+                        box.Close()
+                    Next
+                End Sub
+            timer.Start()
+            stepAction()
+        End Using
+        Return count
     End Function
 
     ' Raises a key press on a control, as the keyboard does.

@@ -25,6 +25,22 @@ Public Class ItemsTests
             End Sub)
     End Sub
 
+    <Theory>
+    <InlineData("")>
+    <InlineData("ab")>
+    Public Sub AVolumeThatIsNoNumberIsReportedAndTheItemIsKept(volume As String)
+        RunForms(
+            Sub()
+                Dim form = App.ItemsForm
+                form.Show()
+                form.itemNameBox.Text = "Váza"
+                form.volumeBox.Text = volume
+                Assert.Equal(1, MessagesShown(AddressOf form.saveItem.PerformClick))
+                Assert.Equal("Váza", form.itemNameBox.Text)
+                Assert.Equal(0, Query("select * from items").Rows.Count)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub ShowItemsListsTheTableAndLeadsBack()
         RunForms(
