@@ -11,6 +11,8 @@ Public Class EmployeeForm
     Dim dateDifference As TimeSpan
     Dim daysDiff As Integer
     Dim row As DataRow
+    ' True while a lookup fills the other boxes, so their own lookups don't run.
+    Dim fillingBoxes As Boolean
 
     ''cheching radio button 'Vyhledat Zaměstnance'
     Private Sub SearchEmployee_CheckedChanged(sender As Object, e As EventArgs) Handles SearchEmployee.CheckedChanged
@@ -25,10 +27,13 @@ Public Class EmployeeForm
 
             adapter.SelectCommand = command
             Try
+                ' The handler runs on each check and uncheck, so the rows loaded before are dropped.
+                dsEmployees.Clear()
                 ' Fill opens and closes the connection itself, so no Open call is needed here.
                 adapter.Fill(dsEmployees, "zamestnanci")
             Catch exc As MySqlException
                 MessageBox.Show(exc.Message)
+                Return
             Finally
                 connection.Dispose()
             End Try
@@ -40,18 +45,21 @@ Public Class EmployeeForm
         empSurnameBox.AutoCompleteMode = AutoCompleteMode.Suggest
         empPosBox.AutoCompleteMode = AutoCompleteMode.Suggest
 
+        namesSource.Clear()
         namesSource.AddRange(dsEmployees.Tables("zamestnanci").AsEnumerable().Select(Function(myRow) myRow.Field(Of String)("name")).ToArray())
         empNameBox.AutoCompleteCustomSource = namesSource
 
+        surnamesSource.Clear()
         surnamesSource.AddRange(dsEmployees.Tables("zamestnanci").AsEnumerable().Select(Function(myRow) myRow.Field(Of String)("surname")).ToArray())
         empSurnameBox.AutoCompleteCustomSource = surnamesSource
 
+        posSource.Clear()
         posSource.AddRange(dsEmployees.Tables("zamestnanci").AsEnumerable().Select(Function(myRow) myRow.Field(Of String)("position")).ToArray())
         empPosBox.AutoCompleteCustomSource = posSource
     End Sub
 
-    ''function for create new Employee
-    Private Sub insertEmployee()
+    ''function for create new Employee; True once it is saved
+    Private Function insertEmployee() As Boolean
         Using connection As New MySqlConnection(connString), command As New MySqlCommand
             With command
                 .Connection = connection
@@ -71,13 +79,14 @@ Public Class EmployeeForm
                 connection.Open()
                 command.ExecuteNonQuery()
                 connection.Close()
+                insertEmployee = True
             Catch exc As MySqlException
                 MessageBox.Show(exc.Message)
             Finally
                 connection.Dispose()
             End Try
         End Using
-    End Sub
+    End Function
 
     ''Checking 'Přidat Zaměstnance' radio button 
     Private Sub AddEmployee_CheckedChanged(sender As Object, e As EventArgs) Handles AddEmployee.CheckedChanged
@@ -91,42 +100,48 @@ Public Class EmployeeForm
     ''searching further info for first search criteria
     Private Sub empNameBox_TextChanged(sender As Object, e As EventArgs) Handles empNameBox.TextChanged
         ' Lookups run only in search mode, so typing a new employee never overwrites the other
-        ' fields.
-        If SearchEmployee.Checked = True Then
+        ' fields, and only once the employees are loaded.
+        If SearchEmployee.Checked = True AndAlso Not fillingBoxes AndAlso dsEmployees.Tables.Contains("zamestnanci") Then
             ' Doubling single quotes keeps the typed text a valid DataTable.Select string literal,
             ' so a value containing an apostrophe can't end the filter early. Only the first
             ' matching row is used; with no match the other fields keep what they hold.
             row = dsEmployees.Tables("zamestnanci").Select("name = '" & empNameBox.Text.Replace("'", "''") & "'").FirstOrDefault()
             If Not IsNothing(row) Then
-                ' Setting the other boxes raises their TextChanged handlers too, which look up
-                ' again by their own column.
+                ' Setting the other boxes raises their TextChanged handlers too, which skip their
+                ' lookups while fillingBoxes is set.
+                fillingBoxes = True
                 empSurnameBox.Text = row.Item("surname")
                 empPosBox.Text = row.Item("position")
                 startDatePicker.Value = row.Item("started_in_company")
+                fillingBoxes = False
             End If
         End If
     End Sub
 
     ''searching further info for second search criteria
     Private Sub empSurnameBox_TextChanged(sender As Object, e As EventArgs) Handles empSurnameBox.TextChanged
-        If SearchEmployee.Checked = True Then
+        If SearchEmployee.Checked = True AndAlso Not fillingBoxes AndAlso dsEmployees.Tables.Contains("zamestnanci") Then
             row = dsEmployees.Tables("zamestnanci").Select("surname = '" & empSurnameBox.Text.Replace("'", "''") & "'").FirstOrDefault()
             If Not IsNothing(row) Then
+                fillingBoxes = True
                 empNameBox.Text = row.Item("name")
                 empPosBox.Text = row.Item("position")
                 startDatePicker.Value = row.Item("started_in_company")
+                fillingBoxes = False
             End If
         End If
     End Sub
 
     ''searching further info for thirt search criteria
     Private Sub empPosBox_TextChanged(sender As Object, e As EventArgs) Handles empPosBox.TextChanged
-        If SearchEmployee.Checked = True Then
+        If SearchEmployee.Checked = True AndAlso Not fillingBoxes AndAlso dsEmployees.Tables.Contains("zamestnanci") Then
             row = dsEmployees.Tables("zamestnanci").Select("position = '" & empPosBox.Text.Replace("'", "''") & "'").FirstOrDefault()
             If Not IsNothing(row) Then
+                fillingBoxes = True
                 empSurnameBox.Text = row.Item("surname")
                 empNameBox.Text = row.Item("name")
                 startDatePicker.Value = row.Item("started_in_company")
+                fillingBoxes = False
             End If
         End If
     End Sub
@@ -134,7 +149,8 @@ Public Class EmployeeForm
     Private Sub saveEmployee_Click(sender As Object, e As EventArgs) Handles saveEmployee.Click
         ' insertEmployee reads targetDate, so it must be set before the call.
         targetDate = startDatePicker.Value
-        insertEmployee()
+        ' After an error the boxes keep what was typed.
+        If Not insertEmployee() Then Return
         empNameBox.Clear()
         empSurnameBox.Clear()
         empPosBox.Clear()

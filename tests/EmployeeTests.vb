@@ -25,11 +25,16 @@ Public Class EmployeeTests
     Public Sub SearchingByNameSurnameOrPositionFillsTheOtherBoxes()
         RunForms(
             Sub()
-                Exec("insert into employees (name, surname, position, started_in_company) values ('Jan', 'Novák', 'skladník', '2015-06-01'), ('Eva', 'Dvořáková', 'vedoucí', '2012-01-09')")
+                Exec("insert into employees (name, surname, position, started_in_company) values ('Jan', 'Novák', 'skladník', '2015-06-01'), ('Eva', 'Dvořáková', 'vedoucí', '2012-01-09'), ('Petr', 'Novák', 'řidič', '2020-10-10')")
                 Dim form = App.EmployeeForm
                 form.Show()
                 form.SearchEmployee.PerformClick()
                 Assert.False(form.saveEmployee.Enabled)
+
+                ' Petr shares his surname with Jan, who comes first.
+                form.empNameBox.Text = "Petr"
+                Assert.Equal({"Petr", "Novák", "řidič"}, {form.empNameBox.Text, form.empSurnameBox.Text, form.empPosBox.Text})
+                Assert.Equal(New Date(2020, 10, 10), form.startDatePicker.Value)
 
                 form.empNameBox.Text = "Eva"
                 Assert.Equal({"Dvořáková", "vedoucí"}, {form.empSurnameBox.Text, form.empPosBox.Text})
@@ -46,6 +51,19 @@ Public Class EmployeeTests
                 ' No match, even with an apostrophe: the other boxes keep what they hold.
                 form.empNameBox.Text = "O'Brien"
                 Assert.Equal({"Dvořáková", "vedoucí"}, {form.empSurnameBox.Text, form.empPosBox.Text})
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SearchingWithTheDatabaseUnreachableIsReportedAndTypingStillWorks()
+        RunForms(
+            Sub()
+                connString = TestConnString.Replace("warehousedb_test", "warehousedb_missing")
+                Dim form = App.EmployeeForm
+                form.Show()
+                Assert.Equal(1, MessagesShown(AddressOf form.SearchEmployee.PerformClick))
+                form.empNameBox.Text = "Jan"
+                Assert.Equal("", form.empSurnameBox.Text)
             End Sub)
     End Sub
 
