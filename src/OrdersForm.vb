@@ -27,6 +27,7 @@ Public Class OrdersForm
 
             Catch ex As MySqlException
                 MessageBox.Show(ex.Message)
+                Return
             Finally
                 conn.Dispose()
             End Try
@@ -75,7 +76,7 @@ Public Class OrdersForm
     End Sub
 
     ''' <summary>
-    ''' Inserts the order header in a transaction and returns the highest id_order_processed. On a
+    ''' Inserts the order header in a transaction and returns its id_order_processed. On a
     ''' MySqlException it rolls back, shows the message and returns Nothing.
     ''' </summary>
     Private Function insertToOrdersProcessed()
@@ -85,7 +86,12 @@ Public Class OrdersForm
         placeSrcRow = dsOrders.Tables("mista").Select("whole_place_name = '" & Replace(CStr(placesListBox.SelectedValue), "'", "''") & "'").FirstOrDefault
 
         Using conn As New MySqlConnection(connString)
-            conn.Open()
+            Try
+                conn.Open()
+            Catch ex As MySqlException
+                MessageBox.Show(ex.Message)
+                Return Nothing
+            End Try
             Using trans_act = conn.BeginTransaction, cmd As New MySqlCommand
 
                 With cmd
@@ -105,7 +111,8 @@ Public Class OrdersForm
 
                 Try
                     cmd.ExecuteNonQuery()
-                    cmd.CommandText = "select max(id_order_processed) from order_processed"
+                    ' The id made by this connection's insert, not another client's.
+                    cmd.CommandText = "select last_insert_id()"
                     insertToOrdersProcessed = cmd.ExecuteScalar
                     trans_act.Commit()
                     conn.Close()
@@ -126,6 +133,11 @@ Public Class OrdersForm
     Private Sub saveOrder_Click(sender As Object, e As EventArgs) Handles saveOrder.Click
         Dim order_content_text As String = "insert into order_contents(id_order_contents, item_id) values (@idcont,@iditem)"
 
+        If itemsListView.Rows.Count = 0 OrElse employeeListBox.SelectedValue Is Nothing OrElse placesListBox.SelectedValue Is Nothing Then
+            MessageBox.Show("Vyberte zaměstnance, místo a alespoň jeden výrobek.")
+            Return
+        End If
+
         ' Adds one value tuple per extra grid row, e.g. 3 rows give
         ' (@idcont,@iditem),(@idcont,@iditem1),(@idcont,@iditem2).
         For i = 1 To itemsListView.Rows.Count - 1
@@ -141,12 +153,14 @@ Public Class OrdersForm
                 ' The header is inserted here, before the contents, and every content row gets its
                 ' id.
                 .Parameters.AddWithValue("@idcont", insertToOrdersProcessed)
-                ' Row 0 must exist, because its id fills the base @iditem.
+                ' Row 0 exists (checked above), and its id fills the base @iditem.
                 .Parameters.AddWithValue("@iditem", itemsListView.Rows(0).Cells("id_items").Value)
                 For i = 1 To itemsListView.Rows.Count - 1
                     .Parameters.AddWithValue("@iditem" & i, itemsListView.Rows(i).Cells("id_items").Value)
                 Next
             End With
+            ' Without a saved header there is no order to put the items in.
+            If cmd.Parameters("@idcont").Value Is Nothing Then Return
 
             Try
                 conn.Open()

@@ -79,4 +79,62 @@ Public Class OrderTests
                 Assert.Contains("2 3", Query("select concat(id_order_contents, ' ', item_id) from order_contents").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
             End Sub)
     End Sub
+
+    <Theory>
+    <InlineData("no item")>
+    <InlineData("no employee")>
+    Public Sub AnOrderWithoutItemsOrEmployeeIsReportedAndNotSaved(missing As String)
+        RunForms(
+            Sub()
+                FillDatabase()
+                If missing = "no employee" Then Exec("truncate table employees")
+                App.OrdersForm.Show()
+                If missing = "no employee" Then AddItems(0)
+                Assert.Equal(1, MessagesShown(AddressOf App.OrdersForm.saveOrder.PerformClick))
+                Assert.Equal(0, Query("select * from order_processed").Rows.Count + Query("select * from order_contents").Rows.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnUnreachableDatabaseIsReportedOnLoadAndOnSave()
+        RunForms(
+            Sub()
+                FillDatabase()
+                App.OrdersForm.Show()
+                AddItems(0)
+                connString = TestConnString.Replace("warehousedb_test", "warehousedb_missing")
+                Assert.Equal(1, MessagesShown(AddressOf App.OrdersForm.saveOrder.PerformClick))
+                Using other As New OrdersForm
+                    Dim n = MessagesShown(AddressOf other.Show)
+                    Console.Error.WriteLine("DBG " & n & " " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().FullName)) & " " & other.placesListBox.Items.Count)
+                    Assert.Equal(1, n)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnotherClientsOrderSavedMeanwhileGetsNoneOfTheItems()
+        RunForms(
+            Sub()
+                FillDatabase()
+                ' Holds a complete order's header insert for two seconds; another client saves an
+                ' incomplete header of its own after one.
+                Exec("create or replace trigger slow_header after insert on order_processed for each row do sleep(new.order_complete * 2)")
+                Try
+                    App.OrdersForm.Show()
+                    AddItems(0)
+                    App.OrdersForm.yesButton.PerformClick()
+                    Dim otherClient = Threading.Tasks.Task.Run(
+                        Sub()
+                            Threading.Thread.Sleep(1000)
+                            Exec("insert into order_processed (order_complete) values (0)")
+                        End Sub)
+                    App.OrdersForm.saveOrder.PerformClick()
+                    otherClient.Wait()
+                Finally
+                    Exec("drop trigger slow_header")
+                End Try
+                Assert.Equal({"1 1"}, Query("select concat(id_order_contents, ' ', item_id) from order_contents").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+            End Sub)
+    End Sub
 End Class
