@@ -105,9 +105,7 @@ Public Class OrderTests
                 connString = TestConnString.Replace("warehousedb_test", "warehousedb_missing")
                 Assert.Equal(1, MessagesShown(AddressOf App.OrdersForm.saveOrder.PerformClick))
                 Using other As New OrdersForm
-                    Dim n = MessagesShown(AddressOf other.Show)
-                    Console.Error.WriteLine("DBG " & n & " " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().FullName)) & " " & other.placesListBox.Items.Count)
-                    Assert.Equal(1, n)
+                    Assert.Equal(1, MessagesShown(AddressOf other.Show))
                 End Using
             End Sub)
     End Sub
