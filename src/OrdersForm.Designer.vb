@@ -25,8 +25,8 @@ Partial Class OrdersForm
         Me.components = New System.ComponentModel.Container()
         Me.employeeLabel = New System.Windows.Forms.Label()
         Me.placeLabel = New System.Windows.Forms.Label()
-        Me.Label3 = New System.Windows.Forms.Label()
-        Me.Label4 = New System.Windows.Forms.Label()
+        Me.processedDateLabel = New System.Windows.Forms.Label()
+        Me.completeLabel = New System.Windows.Forms.Label()
         Me.ordersGroupBox = New System.Windows.Forms.GroupBox()
         Me.orderProcessedDate = New System.Windows.Forms.DateTimePicker()
         Me.placesListBox = New System.Windows.Forms.ComboBox()
@@ -70,23 +70,23 @@ Partial Class OrdersForm
         Me.placeLabel.TabIndex = 1
         Me.placeLabel.Text = "Místo zpracování"
         '
-        'Label3
+        'processedDateLabel
         '
-        Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(21, 101)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(95, 13)
-        Me.Label3.TabIndex = 2
-        Me.Label3.Text = "Datum zpracování"
+        Me.processedDateLabel.AutoSize = True
+        Me.processedDateLabel.Location = New System.Drawing.Point(21, 101)
+        Me.processedDateLabel.Name = "processedDateLabel"
+        Me.processedDateLabel.Size = New System.Drawing.Size(95, 13)
+        Me.processedDateLabel.TabIndex = 2
+        Me.processedDateLabel.Text = "Datum zpracování"
         '
-        'Label4
+        'completeLabel
         '
-        Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(21, 136)
-        Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(99, 13)
-        Me.Label4.TabIndex = 3
-        Me.Label4.Text = "Kompletnost zásilky"
+        Me.completeLabel.AutoSize = True
+        Me.completeLabel.Location = New System.Drawing.Point(21, 136)
+        Me.completeLabel.Name = "completeLabel"
+        Me.completeLabel.Size = New System.Drawing.Size(99, 13)
+        Me.completeLabel.TabIndex = 3
+        Me.completeLabel.Text = "Kompletnost zásilky"
         '
         'ordersGroupBox
         '
@@ -95,8 +95,8 @@ Partial Class OrdersForm
         Me.ordersGroupBox.Controls.Add(Me.employeeListBox)
         Me.ordersGroupBox.Controls.Add(Me.noButton)
         Me.ordersGroupBox.Controls.Add(Me.yesButton)
-        Me.ordersGroupBox.Controls.Add(Me.Label4)
-        Me.ordersGroupBox.Controls.Add(Me.Label3)
+        Me.ordersGroupBox.Controls.Add(Me.completeLabel)
+        Me.ordersGroupBox.Controls.Add(Me.processedDateLabel)
         Me.ordersGroupBox.Controls.Add(Me.placeLabel)
         Me.ordersGroupBox.Controls.Add(Me.employeeLabel)
         Me.ordersGroupBox.Location = New System.Drawing.Point(12, 14)
@@ -274,8 +274,8 @@ Partial Class OrdersForm
     End Sub
     Friend WithEvents employeeLabel As System.Windows.Forms.Label
     Friend WithEvents placeLabel As System.Windows.Forms.Label
-    Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents processedDateLabel As System.Windows.Forms.Label
+    Friend WithEvents completeLabel As System.Windows.Forms.Label
     Friend WithEvents ordersGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents noButton As System.Windows.Forms.RadioButton
     Friend WithEvents yesButton As System.Windows.Forms.RadioButton

@@ -23,35 +23,35 @@ Partial Class login
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(login))
-        Me.Label1 = New System.Windows.Forms.Label()
-        Me.Label2 = New System.Windows.Forms.Label()
+        Me.userLabel = New System.Windows.Forms.Label()
+        Me.passwordLabel = New System.Windows.Forms.Label()
         Me.txtUser = New System.Windows.Forms.TextBox()
         Me.txtPass = New System.Windows.Forms.TextBox()
         Me.loginButton = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.exitButton = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
-        'Label1
+        'userLabel
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.BackColor = System.Drawing.SystemColors.ButtonHighlight
-        Me.Label1.Font = New System.Drawing.Font("Palatino Linotype", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.Location = New System.Drawing.Point(116, 19)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(62, 22)
-        Me.Label1.TabIndex = 0
-        Me.Label1.Text = "Jméno:"
+        Me.userLabel.AutoSize = True
+        Me.userLabel.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.userLabel.Font = New System.Drawing.Font("Palatino Linotype", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.userLabel.Location = New System.Drawing.Point(116, 19)
+        Me.userLabel.Name = "userLabel"
+        Me.userLabel.Size = New System.Drawing.Size(62, 22)
+        Me.userLabel.TabIndex = 0
+        Me.userLabel.Text = "Jméno:"
         '
-        'Label2
+        'passwordLabel
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.BackColor = System.Drawing.SystemColors.ButtonHighlight
-        Me.Label2.Font = New System.Drawing.Font("Palatino Linotype", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.Location = New System.Drawing.Point(116, 60)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(56, 22)
-        Me.Label2.TabIndex = 1
-        Me.Label2.Text = "Heslo:"
+        Me.passwordLabel.AutoSize = True
+        Me.passwordLabel.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.passwordLabel.Font = New System.Drawing.Font("Palatino Linotype", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.passwordLabel.Location = New System.Drawing.Point(116, 60)
+        Me.passwordLabel.Name = "passwordLabel"
+        Me.passwordLabel.Size = New System.Drawing.Size(56, 22)
+        Me.passwordLabel.TabIndex = 1
+        Me.passwordLabel.Text = "Heslo:"
         '
         'txtUser
         '
@@ -77,15 +77,15 @@ Partial Class login
         Me.loginButton.Text = "OK"
         Me.loginButton.UseVisualStyleBackColor = True
         '
-        'Button1
+        'exitButton
         '
-        Me.Button1.Font = New System.Drawing.Font("Palatino Linotype", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Button1.Location = New System.Drawing.Point(236, 117)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 28)
-        Me.Button1.TabIndex = 5
-        Me.Button1.Text = "Konec"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.exitButton.Font = New System.Drawing.Font("Palatino Linotype", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.exitButton.Location = New System.Drawing.Point(236, 117)
+        Me.exitButton.Name = "exitButton"
+        Me.exitButton.Size = New System.Drawing.Size(75, 28)
+        Me.exitButton.TabIndex = 5
+        Me.exitButton.Text = "Konec"
+        Me.exitButton.UseVisualStyleBackColor = True
         '
         'login
         '
@@ -95,12 +95,12 @@ Partial Class login
         Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.ClientSize = New System.Drawing.Size(337, 169)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.exitButton)
         Me.Controls.Add(Me.loginButton)
         Me.Controls.Add(Me.txtPass)
         Me.Controls.Add(Me.txtUser)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.passwordLabel)
+        Me.Controls.Add(Me.userLabel)
         Me.DoubleBuffered = True
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -111,11 +111,11 @@ Partial Class login
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents userLabel As System.Windows.Forms.Label
+    Friend WithEvents passwordLabel As System.Windows.Forms.Label
     Friend WithEvents txtUser As System.Windows.Forms.TextBox
     Friend WithEvents txtPass As System.Windows.Forms.TextBox
     Friend WithEvents loginButton As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents exitButton As System.Windows.Forms.Button
 
 End Class

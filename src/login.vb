@@ -54,7 +54,7 @@ Public Class login
         txtPass.PasswordChar = "*"c
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub exitButton_Click(sender As Object, e As EventArgs) Handles exitButton.Click
         Application.Exit()
     End Sub
 End Class
