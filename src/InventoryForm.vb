@@ -1,8 +1,7 @@
-Imports MySql.Data
 Imports MySql.Data.MySqlClient
 
 Public Class InventoryForm
-    Private dsOrders As DataSet = New DataSet
+    Private dsItems As DataSet = New DataSet
     Private row As DataGridViewRow
 
     Private Sub InventoryForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -13,12 +12,12 @@ Public Class InventoryForm
         Else
             toItems.Text = "Potvrdit"
         End If
-        Using cc As New MySqlConnection(connString)
+        Using conn As New MySqlConnection(connString)
             Using cmd As New MySqlCommand
                 Using da As New MySqlDataAdapter
 
                     With cmd
-                        .Connection = cc
+                        .Connection = conn
                         .CommandText = "select * from items"
                         .CommandType = CommandType.Text
                     End With
@@ -27,16 +26,16 @@ Public Class InventoryForm
                     Try
                         ' If the query fails, only the message is shown and the grid is left
                         ' empty.
-                        da.Fill(dsOrders, "vyrobky")
+                        da.Fill(dsItems, "vyrobky")
                     Catch err As MySqlException
                         MessageBox.Show(err.Message)
                     Finally
-                        cc.Dispose()
+                        conn.Dispose()
                     End Try
                 End Using
             End Using
         End Using
-        itemsListView.DataSource = dsOrders.Tables("vyrobky")
+        itemsListView.DataSource = dsItems.Tables("vyrobky")
     End Sub
 
     Private Sub toItems_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toItems.Click
