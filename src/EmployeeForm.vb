@@ -8,8 +8,6 @@ Public Class EmployeeForm
     Dim posSource As New AutoCompleteStringCollection
     Dim saveNow As Date = Date.Now
     Dim targetDate As Date
-    Dim dateDifference As TimeSpan
-    Dim daysDiff As Integer
     Dim row As DataRow
     ' True while a lookup fills the other boxes, so their own lookups don't run.
     Dim fillingBoxes As Boolean

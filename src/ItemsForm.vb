@@ -11,8 +11,8 @@ Public Class ItemsForm
     'inserting items into the database; True once the item is saved
     Private Function insertItem() As Boolean
 
-        Using conn As New MySql.Data.MySqlClient.MySqlConnection(connString)
-            Using cmd As New MySql.Data.MySqlClient.MySqlCommand
+        Using conn As New MySqlConnection(connString)
+            Using cmd As New MySqlCommand
                 Try
                     With cmd
 

@@ -92,11 +92,11 @@ Public Class OrdersForm
                 MessageBox.Show(ex.Message)
                 Return Nothing
             End Try
-            Using trans_act = conn.BeginTransaction, cmd As New MySqlCommand
+            Using transaction = conn.BeginTransaction, cmd As New MySqlCommand
 
                 With cmd
                     .Connection = conn
-                    .Transaction = trans_act
+                    .Transaction = transaction
                     .CommandText = "insert into order_processed (employee_id, place_of_processing_id, date_processed, order_complete) values (@idemp,@idplc,@opdate,@ordcomp)"
                     .CommandType = CommandType.Text
                     .Parameters.AddWithValue("@idemp", empSrcRow("id_employee"))
@@ -114,13 +114,13 @@ Public Class OrdersForm
                     ' The id made by this connection's insert, not another client's.
                     cmd.CommandText = "select last_insert_id()"
                     insertToOrdersProcessed = cmd.ExecuteScalar
-                    trans_act.Commit()
+                    transaction.Commit()
                     conn.Close()
                 Catch ex As MySqlException
-                    If trans_act IsNot Nothing Then trans_act.Rollback()
+                    If transaction IsNot Nothing Then transaction.Rollback()
                     MessageBox.Show(ex.Message)
                 Finally
-                    conn.Dispose() : trans_act.Dispose()
+                    conn.Dispose() : transaction.Dispose()
                 End Try
 
             End Using
